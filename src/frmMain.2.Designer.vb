@@ -1,0 +1,53 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CSelBlack As System.Windows.Forms.PictureBox
+    Friend WithEvents CSelDarkYellow As System.Windows.Forms.PictureBox
+    Friend WithEvents CSelYellow As System.Windows.Forms.PictureBox
+    Friend WithEvents CSelDarkOrange As System.Windows.Forms.PictureBox
+    Friend WithEvents CSelOrange As System.Windows.Forms.PictureBox
+    Friend WithEvents CSelDarkGreen As System.Windows.Forms.PictureBox
+    Friend WithEvents CSelGreen As System.Windows.Forms.PictureBox
+    Friend WithEvents CSelDarkBlue As System.Windows.Forms.PictureBox
+    Friend WithEvents CSelBlue As System.Windows.Forms.PictureBox
+    Friend WithEvents CSelDarkRed As System.Windows.Forms.PictureBox
+    Friend WithEvents CSelRed As System.Windows.Forms.PictureBox
+    Friend WithEvents Space2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents LineWidthSelector As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Space1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ShapeRectangle As System.Windows.Forms.PictureBox
+    Friend WithEvents ShapeCircle As System.Windows.Forms.PictureBox
+    Friend WithEvents PenMain As System.Windows.Forms.PictureBox
+    Friend WithEvents PenEraser As System.Windows.Forms.PictureBox
+    Friend WithEvents pnltoolboxtitlebar1 As CustomPanel
+    Friend WithEvents btnPin As System.Windows.Forms.PictureBox
+    Friend WithEvents btntbClose As System.Windows.Forms.PictureBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GradFill As System.Windows.Forms.Label
+    Friend WithEvents SLine As System.Windows.Forms.CheckBox
+    Friend WithEvents SBorder As System.Windows.Forms.CheckBox
+    Friend WithEvents GradVert As System.Windows.Forms.RadioButton
+    Friend WithEvents GradHoz As System.Windows.Forms.RadioButton
+    Friend WithEvents PrintDoc As System.Drawing.Printing.PrintDocument
+    Friend WithEvents cyvoliowebsiteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TheMagicButton As System.Windows.Forms.Label
+    Friend WithEvents ShapeText As System.Windows.Forms.PictureBox
+    Friend WithEvents ShapeImage As System.Windows.Forms.PictureBox
+    Friend WithEvents labText As System.Windows.Forms.Label
+    Friend WithEvents labFont As System.Windows.Forms.Label
+    Friend WithEvents Space4 As System.Windows.Forms.PictureBox
+    Friend WithEvents txtText As System.Windows.Forms.TextBox
+    Friend WithEvents txtFont As System.Windows.Forms.TextBox
+    Friend WithEvents labImg As System.Windows.Forms.Label
+    Friend WithEvents Sscale As System.Windows.Forms.CheckBox
+    Friend WithEvents txtimg As System.Windows.Forms.TextBox
+    Friend WithEvents ImagePreview1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ExportAsBitmapToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Sshadow As System.Windows.Forms.CheckBox
+    Friend WithEvents FullScreenToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+End Class
