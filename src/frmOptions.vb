@@ -400,7 +400,7 @@ Public Class frmOptions
             x.Create()
             System.Threading.Thread.Sleep(1000)
             MsgBox("Associating The 3Board Document File Was Successful", MsgBoxStyle.Information, "3Board 2006")
-        Catch se As Security.SecurityException
+        Catch se As System.Security.SecurityException
             MsgBox("User Account Restrictions Have Prevented 3Board From Associating The 3Board Document File .BPD, Please Try Again Logged In As Administrator!", MsgBoxStyle.Exclamation, "3Board 2006")
 
         Catch ex As Exception

@@ -1,0 +1,30 @@
+''' <summary>
+''' Start form. It loads the saved theme, keeps the command line, turns settings saving off for
+''' "nosettingsave", then shows the main window and leaves the screen. frmMain's Closed handler
+''' ends the program.
+''' </summary>
+Public Class Splash
+    Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+        Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
+        Me.ShowInTaskbar = False
+        Me.StartPosition = FormStartPosition.CenterScreen
+        Me.Size = New Size(1, 1)
+        Me.Text = "3Board"
+    End Sub
+
+    Private Sub Splash_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        GetGUIVars.WorkOutGUIVars()
+        Globalvar.CurrentStartupCommand = Command()
+        If HasOtherStartupCommands() Then
+            My.Application.SaveMySettingsOnExit = False
+        End If
+    End Sub
+
+    Private Sub Splash_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+        Me.Hide()
+        frmMain.Show()
+    End Sub
+
+End Class
