@@ -1,0 +1,36 @@
+''' <summary>
+''' Starts and ends the program the way its users do, for the tests.
+''' </summary>
+Public Module Program
+    Public Function Main() As iBoard.frmMain
+        Return Ui(Function() iBoard.My.MyProject.Forms.frmMain)
+    End Function
+
+    ''' <summary>Shows the start form, which opens the main window and its welcome dialog.</summary>
+    Public Function StartToWelcome() As Form
+        UiAsync(Sub() iBoard.My.MyProject.Forms.Splash.Show())
+        Return WaitForForm("frmWelcome")
+    End Function
+
+    ''' <summary>Starts the program and presses the welcome dialog's New button.</summary>
+    Public Function StartWithNewDocument() As iBoard.frmMain
+        ClickControl(StartToWelcome(), "btnNew")
+        Finish()
+        Return Main()
+    End Function
+
+    Public Function ActiveDoc() As iBoard.frmDoc
+        Return Ui(Function() CType(iBoard.My.MyProject.Forms.frmMain.ActiveMdiChild, iBoard.frmDoc))
+    End Function
+
+    ''' <summary>Ends the program without the save prompts, so the next test starts afresh.</summary>
+    Public Sub Quit()
+        CloseDialogs()
+        Ui(Sub()
+               For Each f In Application.OpenForms.OfType(Of iBoard.frmDoc)().ToList()
+                   f.IsDirty = False
+               Next
+               Application.Exit()
+           End Sub)
+    End Sub
+End Module
