@@ -24,7 +24,15 @@ Public Class Splash
 
     Private Sub Splash_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
         Me.Hide()
-        frmMain.Show()
+        Try
+            frmMain.Show()
+        Catch ex As ObjectDisposedException
+            ' Exit on the welcome dialog, which frmMain's Load shows, closed every form while
+            ' that dialog's loop ran, and its quit message ended only that loop. Under Mono the
+            ' quit goes to the context's main form, so with none it reaches this loop too.
+            My.Application.ApplicationContext.MainForm = Nothing
+            Application.Exit()
+        End Try
     End Sub
 
 End Class

@@ -484,6 +484,7 @@ Partial Class frmMain
         Me.StatusStrip.Location = New System.Drawing.Point(0, 544)
         Me.StatusStrip.Name = "StatusStrip"
         Me.StatusStrip.Size = New System.Drawing.Size(792, 22)
+        Me.StatusStrip.AutoSize = False
         Me.StatusStrip.TabIndex = 7
         Me.StatusStrip.Text = "StatusStrip"
         '

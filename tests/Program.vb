@@ -6,8 +6,13 @@ Public Module Program
         Return Ui(Function() iBoard.My.MyProject.Forms.frmMain)
     End Function
 
-    ''' <summary>Shows the start form, which opens the main window and its welcome dialog.</summary>
+    ''' <summary>Shows the start form, which opens the main window and its welcome dialog. The
+    ''' program's shared state is first put back as a new process has it.</summary>
     Public Function StartToWelcome() As Form
+        GetType(iBoard.frmMain).GetField("documentCount", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, 0)
+        iBoard.Globalvar.clickno = Nothing
+        iBoard.Globalvar.speccur = False
+        iBoard.My.MySettings.Default.Reload()
         UiAsync(Sub() iBoard.My.MyProject.Forms.Splash.Show())
         Return WaitForForm("frmWelcome")
     End Function
