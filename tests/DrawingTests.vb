@@ -7,23 +7,8 @@ Public Class DrawingTests
 
     Private Const Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
 
-    Public Sub New()
-        Fresh()
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
         Quit()
-        Fresh()
-    End Sub
-
-    ''' <summary>As in a new process: no documents counted, no gesture to swallow, settings
-    ''' as stored (else every seventh start in this process asks about updates).</summary>
-    Private Shared Sub Fresh()
-        Ui(Sub()
-               GetType(frmMain).GetField("documentCount", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).SetValue(Nothing, 0)
-               Globalvar.clickno = Nothing
-               iBoard.My.MySettings.Default.Reload()
-           End Sub)
     End Sub
 
     Private Shared Sub Raise(c As Control, name As String, e As EventArgs)

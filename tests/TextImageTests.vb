@@ -4,22 +4,8 @@ Public Class TextImageTests
 
     Private ReadOnly Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "ti" & Guid.NewGuid().ToString("N"))
 
-    Private ReadOnly Count As Reflection.FieldInfo = GetType(iBoard.frmMain).GetField("documentCount", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)
-    Private ReadOnly Count0 As Object = Count.GetValue(Nothing), Countdown0 As Integer = Ui(Function() iBoard.My.Settings.TimeToUpdate)
-
-    Public Sub New()
-        ' Module and Shared state outlive a run of the program here: start as a fresh process would,
-        ' and leave that state as found, so that other test classes are not disturbed.
-        iBoard.Globalvar.clickno = Nothing
-        Ui(Sub() iBoard.My.Settings.TimeToUpdate = 7) ' keeps the every-seventh-start update prompt away
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
         Quit()
-        iBoard.Globalvar.clickno = Nothing
-        iBoard.Globalvar.speccur = False
-        Count.SetValue(Nothing, Count0)
-        Ui(Sub() iBoard.My.Settings.TimeToUpdate = Countdown0)
         If IO.Directory.Exists(Dir) Then IO.Directory.Delete(Dir, True)
     End Sub
 
