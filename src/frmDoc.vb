@@ -798,13 +798,11 @@ Public Class frmDoc
                         SFD.FileName = "3BoardDocument" & menum & ".bpd"
                     End If
                     SaveResult = SFD.ShowDialog
-                    ' After a save, the view leaves ViewList, is detached from the MDI parent,
-                    ' and the document's items are cleared. Cancelling the save dialog cancels
-                    ' the close.
+                    ' After a save, the view leaves ViewList and the document's items are
+                    ' cleared. Cancelling the save dialog cancels the close.
                     If SaveResult = DialogResult.OK Then
                         MainDoc.SaveDocument(SFD.FileName)
                         MainDoc.ViewList.Remove(Me)
-                        Me.MdiParent = Nothing
                         MainDoc.GraphicsItems.Clear()
                     ElseIf SaveResult = DialogResult.Cancel Then
                         e.Cancel = True

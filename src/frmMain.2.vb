@@ -11,7 +11,7 @@ Partial Public Class frmMain
     Private WithEvents UpdateMenuItem As System.Windows.Forms.ToolStripMenuItem
 
 
-    Public Sub ShowNewForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripButton.Click, NewWindowToolStripMenuItem.Click, NewToolStripMenuItem.Click
+    Public Sub ShowNewForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripButton.Click, NewToolStripMenuItem.Click
         ' The new document starts with no size lock, even if a lock flag was left set.
         SquareSize = False
         SquareSize2 = False
@@ -76,7 +76,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub NewWindow()
+    Private Sub NewWindow() Handles NewWindowToolStripMenuItem.Click
         Try
             Dim frmDocMain As frmDoc
             frmDocMain = ActiveMdiChild

@@ -105,6 +105,9 @@ Partial Public Class frmMain
                     ' The orientation chosen in the printer dialog is copied back to printland.
                     ' The next print or preview then starts from that choice.
                     printland = PrintDoc.DefaultPageSettings.Landscape
+                    ' Mono's print preview leaves its own controller on PrintDoc, so the printer one is
+                    ' set again here.
+                    PrintDoc.PrintController = New System.Drawing.Printing.StandardPrintController
                     PrintDoc.Print()
                 End If
                 SuspendRenderNotificationBox = False

@@ -11,4 +11,5 @@ dotnet build tests/iBoard.Tests.vbproj
 export MONO_IOMAP=all http_proxy=http://127.0.0.1:18771/
 xvfb-run -a -s "-screen 0 1280x1024x24" mono \
   "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
-  tests/bin/Debug/net48/iBoard.Tests.dll -parallel none
+  tests/bin/Debug/net48/iBoard.Tests.dll -parallel none | tee /tmp/iboard-tests.log
+awk '/Total:/ {gsub(",", ""); print $3 - $5 - $7 - $9 " passed, " $5 + $7 " failed"}' /tmp/iboard-tests.log
