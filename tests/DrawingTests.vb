@@ -5,14 +5,12 @@
 Public Class DrawingTests
     Implements IDisposable
 
-    Private Const Flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
-
     Public Sub Dispose() Implements IDisposable.Dispose
         Quit()
     End Sub
 
     Private Shared Sub Raise(c As Control, name As String, e As EventArgs)
-        Ui(Sub() GetType(Control).GetMethod(name, Flags).Invoke(c, {e}))
+        Ui(Sub() UiHelper.Raise(c, name, e))
     End Sub
 
     Private Shared Sub Click(c As Control)
@@ -46,14 +44,6 @@ Public Class DrawingTests
                       doc.Refresh()
                       Return doc.picgraphics.GetPixel(x, y)
                   End Function)
-    End Function
-
-    Private Shared Function Field(o As Object, name As String) As Object
-        Dim t = o.GetType()
-        Do Until t Is Nothing OrElse t.GetField(name, Flags) IsNot Nothing
-            t = t.BaseType
-        Loop
-        Return If(t Is Nothing, Nothing, t.GetField(name, Flags).GetValue(o))
     End Function
 
     ''' <summary>Waits for the colour dialog, optionally picks a colour, and presses OK.</summary>
@@ -207,10 +197,10 @@ Public Class DrawingTests
         Click(main.btnSwap)
         AssertArgb(Color.Yellow, Ui(Function() main.ColorMain1.BackColor))
         AssertArgb(Color.Red, Ui(Function() main.ColorMain2.BackColor))
-        UiAsync(Sub() GetType(Control).GetMethod("OnDoubleClick", Flags).Invoke(main.ColorMain1, {EventArgs.Empty}))
+        UiAsync(Sub() UiHelper.Raise(main.ColorMain1, "OnDoubleClick", EventArgs.Empty))
         PickColour(Color.Teal)
         AssertArgb(Color.Teal, Ui(Function() main.ColorMain1.BackColor))
-        UiAsync(Sub() GetType(Control).GetMethod("OnDoubleClick", Flags).Invoke(main.ColorMain2, {EventArgs.Empty}))
+        UiAsync(Sub() UiHelper.Raise(main.ColorMain2, "OnDoubleClick", EventArgs.Empty))
         PickColour(Nothing)
         AssertArgb(Color.Red, Ui(Function() main.ColorMain2.BackColor))
         Click(main.ShapeRectangle)

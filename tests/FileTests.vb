@@ -13,7 +13,7 @@ Public Class FileTests
     End Sub
 
     Private Shared Sub Mouse(doc As Form, name As String, x As Integer, y As Integer)
-        GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(doc, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+        Raise(doc, name, New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
     End Sub
 
     ''' <summary>Picks a toolbox tool and drags it on the active document through one middle point.</summary>
@@ -225,7 +225,7 @@ Public Class FileTests
         ' Modal dialogs get no paint messages in the test host, so the preview is painted here.
         Dim page = Ui(Function()
                           pv.PrintPreviewControl.Refresh()
-                          Dim pages = GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(pv.PrintPreviewControl)
+                          Dim pages = Field(pv.PrintPreviewControl, "page_infos")
                           Return New Bitmap(CType(pages, Printing.PreviewPageInfo())(0).Image)
                       End Function)
         Ui(AddressOf pv.Close)

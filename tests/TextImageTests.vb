@@ -10,7 +10,7 @@ Public Class TextImageTests
     End Sub
 
     Private Shared Sub Mouse(c As Control, name As String, x As Integer, y As Integer, Optional b As MouseButtons = MouseButtons.Left)
-        GetType(Control).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New MouseEventArgs(b, 2, x, y, 0)})
+        Raise(c, name, New MouseEventArgs(b, 2, x, y, 0))
     End Sub
 
     ''' <summary>Press, move and release on the document in one posted action, so that no stray
@@ -34,14 +34,6 @@ Public Class TextImageTests
                       Return Enumerable.Range(r.Left, r.Width).Sum(Function(x) Enumerable.Range(r.Top, r.Height).Count(
                           Function(y) doc.picgraphics.GetPixel(x, y).ToArgb() <> Color.White.ToArgb()))
                   End Function)
-    End Function
-
-    Private Shared Function Priv(o As Object, name As String) As Object
-        Dim t = o.GetType()
-        Do While t.GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) Is Nothing
-            t = t.BaseType
-        Loop
-        Return t.GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(o)
     End Function
 
     ''' <summary>Makes a red 40 x 20 PNG and opens it with the image tool's Open button.</summary>
@@ -71,7 +63,7 @@ Public Class TextImageTests
            End Sub)
         ClickControl(main, "btnFont")
         Dim dlg = WaitForForm(Function(f) f.Modal, "the font dialog")
-        Ui(Sub() CType(Priv(Priv(dlg, "owner"), "fontsizeListBox"), ListBox).SelectedItem = "20")
+        Ui(Sub() CType(Field(Field(dlg, "owner"), "fontsizeListBox"), ListBox).SelectedItem = "20")
         Answer("OK")
         Finish()
         Assert.Contains("20pt", Ui(Function() main.txtFont.Text))
@@ -98,7 +90,7 @@ Public Class TextImageTests
         Ui(Sub() pv.Refresh()) ' under Xvfb here a modal form gets no first paint by itself
         Assert.Equal("Preview me", Ui(Function() pv.labsizer.Text))
         Assert.Equal(Ui(Function() pv.labsizer.Width + 40 + 2), Ui(Function() pv.Width))
-        UiAsync(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pv, {EventArgs.Empty}))
+        UiAsync(Sub() Raise(pv, "OnClick", EventArgs.Empty))
         Finish()
         Assert.False(Ui(Function() pv.Visible))
     End Sub

@@ -151,7 +151,13 @@ Public Module UiHelper
     Public Sub ClickControl(form As Form, name As String)
         Dim c = Ui(Function() form.Controls.Find(name, True).FirstOrDefault())
         If c Is Nothing Then Throw New ArgumentException("No control " & name & " on " & form.Name)
-        UiAsync(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty}))
+        UiAsync(Sub() Raise(c, "OnClick", EventArgs.Empty))
+    End Sub
+
+    ''' <summary>Calls a control's protected On... method (OnClick, OnMouseDown...), so that its
+    ''' own overrides and handlers run. Call it on the UI thread.</summary>
+    Public Sub Raise(c As Control, name As String, e As EventArgs)
+        GetType(Control).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {e})
     End Sub
 
     Private Function TopModal() As Form
@@ -166,7 +172,8 @@ Public Module UiHelper
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(AllControls(x)))
     End Function
 
-    Private Function Field(o As Object, name As String) As Object
+    ''' <summary>Reads a private field of o or of one of its base types; Nothing when none has it.</summary>
+    Public Function Field(o As Object, name As String) As Object
         Dim t = o.GetType()
         Do While t IsNot Nothing
             Dim f = t.GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
