@@ -3,7 +3,10 @@
 # with a cups-pdf printer as the default printer and the update check pointed at this machine.
 set -euo pipefail
 cd "$(dirname "$0")/.."
-lpstat -r >/dev/null 2>&1 || { service cups start >/dev/null 2>&1 || cupsd; sleep 2; }
+if ! lpstat -r | grep -q "scheduler is running"; then
+  service cups start >/dev/null 2>&1 || cupsd
+  for i in $(seq 30); do lpstat -r | grep -q "scheduler is running" && break; sleep 1; done
+fi
 lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd
 lpadmin -d PDF
 dotnet build stubs/UpdateServer/UpdateServer.vbproj
