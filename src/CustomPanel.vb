@@ -97,10 +97,9 @@ Public Class CustomPanel
 
     Private Function CornerPath(ByVal rect As Rectangle) As GraphicsPath
         Dim d As Integer = Math.Min(m_Curvature * 2, Math.Min(rect.Width, rect.Height))
-        Dim all As Boolean = m_CurveMode = CornerCurveMode.All
-        Dim topLeft As Boolean = all OrElse m_CurveMode <> CornerCurveMode.BottomRight_TopRight_BottomLeft
-        Dim bottomLeft As Boolean = all OrElse m_CurveMode <> CornerCurveMode.TopLeft_TopRight
-        Dim bottomRight As Boolean = all OrElse m_CurveMode = CornerCurveMode.BottomRight_TopRight_BottomLeft
+        Dim topLeft As Boolean = m_CurveMode <> CornerCurveMode.BottomRight_TopRight_BottomLeft
+        Dim bottomLeft As Boolean = m_CurveMode <> CornerCurveMode.TopLeft_TopRight
+        Dim bottomRight As Boolean = m_CurveMode = CornerCurveMode.All OrElse m_CurveMode = CornerCurveMode.BottomRight_TopRight_BottomLeft
         Dim path As New GraphicsPath
         If d <= 0 Then
             path.AddRectangle(rect)
