@@ -34,10 +34,6 @@ Public Class DrawingTests
         Raise(doc, "OnMouseUp", New MouseEventArgs(b, 1, pts.Last().X, pts.Last().Y, 0))
     End Sub
 
-    Private Shared Function Items(doc As frmDoc) As List(Of GraphicsItem)
-        Return Ui(Function() doc.GetDocument().GraphicsItems.ToList())
-    End Function
-
     ''' <summary>Repaints the document and reads its composed bitmap.</summary>
     Private Shared Function Pixel(doc As frmDoc, x As Integer, y As Integer) As Color
         Return Ui(Function()

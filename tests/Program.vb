@@ -28,6 +28,11 @@ Public Module Program
         Return Ui(Function() CType(iBoard.My.MyProject.Forms.frmMain.ActiveMdiChild, iBoard.frmDoc))
     End Function
 
+    ''' <summary>A copy of the items of the document that doc views.</summary>
+    Public Function Items(doc As iBoard.frmDoc) As List(Of iBoard.GraphicsItem)
+        Return Ui(Function() doc.GetDocument().GraphicsItems.ToList())
+    End Function
+
     ''' <summary>Ends the program without the save prompts, so the next test starts afresh.</summary>
     Public Sub Quit()
         CloseDialogs()

@@ -23,10 +23,6 @@ Public Class TextImageTests
                 End Sub)
     End Sub
 
-    Private Shared Function Items(doc As iBoard.frmDoc) As List(Of iBoard.GraphicsItem)
-        Return Ui(Function() doc.GetDocument().GraphicsItems.ToList())
-    End Function
-
     ''' <summary>Repaints the document and counts the non-white pixels of its composed picture in r.</summary>
     Private Shared Function Inked(doc As iBoard.frmDoc, r As Rectangle) As Integer
         Return Ui(Function()
