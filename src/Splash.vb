@@ -11,7 +11,6 @@ Public Class Splash
         Me.ShowInTaskbar = False
         Me.StartPosition = FormStartPosition.CenterScreen
         Me.Size = New Size(1, 1)
-        Me.Text = "3Board"
     End Sub
 
     Private Sub Splash_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load

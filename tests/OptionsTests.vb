@@ -91,7 +91,7 @@ Public Class OptionsTests
 
     <Fact>
     Public Sub StartupPromptEverySeventhStartFindsNewUpdateAndStartsIt()
-        Serve("3.7.0", "yes", "Faster, smaller", "http://127.0.0.1:18771/3Board-3.7.0")
+        Serve("3.7.0", "yes", "Faster, smaller", "http://127.0.0.1:18771/setup-3.7.0")
         Ui(Sub() S.TimeToUpdate = 1)
         UiAsync(Sub() iBoard.My.MyProject.Forms.Splash.Show())
         Assert.Equal("Do You Want To Check For Updates?", Answer("Yes"))
