@@ -368,6 +368,9 @@ Partial Public Class frmMain
                 PrintDialog1.Text = "3Board 2006 - Print Preview"
                 ' The preview renders through the same PrintPage handler, so it uses the options
                 ' just set in PrintSet.
+                ' Mono's preview keeps the controller an earlier preview left on PrintDoc, which
+                ' sends the pages to that preview, so a plain one is set again here.
+                PrintDoc.PrintController = New System.Drawing.Printing.StandardPrintController
                 PrintDialog1.ShowDialog()
                 SuspendRenderNotificationBox = False
             End If
