@@ -157,8 +157,9 @@ Partial Public Class frmMain
             For Each ChildForm In Me.MdiChildren
                 ChildForm.Close()
             Next
-            ' Exit runs whether or not each child actually closed.
-            Application.Exit()
+            ' Exit runs only once every child has closed: Mono's Application.Exit closes each
+            ' form without heeding a document's Cancel.
+            If Me.MdiChildren.Length = 0 Then Application.Exit()
         Catch ex As Exception
         End Try
     End Sub

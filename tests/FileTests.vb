@@ -234,12 +234,15 @@ Public Class FileTests
     End Function
 
     <Fact>
-    Public Sub PrintPreviewRendersDrawingAtWindowScale()
+    Public Sub PrintPreviewRendersDrawingAtWindowScaleEachTime()
         Dim doc = DrawnDoc()
-        Dim page = PreviewPage(False)
-        Dim scale = page.Width / Ui(Function() doc.Width)
-        Assert.False(IsWhite(page.GetPixel(CInt(225 * scale), CInt(120 * scale))))
-        Assert.True(IsWhite(page.GetPixel(CInt(225 * scale), CInt(20 * scale))))
+        ' A second preview straight after the first shows the page too.
+        For i = 1 To 2
+            Dim page = PreviewPage(False)
+            Dim scale = page.Width / Ui(Function() doc.Width)
+            Assert.False(IsWhite(page.GetPixel(CInt(225 * scale), CInt(120 * scale))))
+            Assert.True(IsWhite(page.GetPixel(CInt(225 * scale), CInt(20 * scale))))
+        Next
     End Sub
 
     <Fact>
@@ -273,5 +276,17 @@ Public Class FileTests
             Finish()
             WaitUntil(Function() Application.OpenForms.Count = 0, "the program to end by " & way)
         Next
+        ' With a changed document, Cancel keeps the program open with the drawing; No then ends it.
+        Dim doc = DrawnDoc()
+        Dim window = Program.Main()
+        UiAsync(Sub() window.ExitToolStripMenuItem.PerformClick())
+        Assert.Equal("Do you want to Save changes?", Answer("Cancel"))
+        Finish()
+        Assert.True(Ui(Function() window.Visible AndAlso doc.Visible))
+        Assert.Equal(2, Ui(Function() doc.GetDocument().GraphicsItems.Count))
+        UiAsync(Sub() window.ExitToolStripMenuItem.PerformClick())
+        Answer("No")
+        Finish()
+        WaitUntil(Function() Application.OpenForms.Count = 0, "the program to end after No")
     End Sub
 End Class
