@@ -57,16 +57,15 @@ Public Class ExportSet
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
 
-        ' The offset is converted first, so if CInt cannot read the text, for example an empty
-        ' box, the mode is not saved either. The dialog still closes as OK.
+        ' The mode is saved first, so if CInt cannot read the offset, for example an empty box,
+        ' only the offset keeps its old value. The dialog still closes as OK.
         Try
             'Save the current settings
-            Globalvar.exoffset = CInt(OffsetValue.Text)
-
             If selSizeMode01.Checked Then Globalvar.exopt = 1
             If selSizeMode02.Checked Then Globalvar.exopt = 2
             If selSizeMode03.Checked Then Globalvar.exopt = 3
 
+            Globalvar.exoffset = CInt(OffsetValue.Text)
 
         Catch ex As Exception
 

@@ -40,9 +40,9 @@ Public Module Globalvar
         ' result is "repor...".
         Dim FN As String = ParseFileName(FilePath, IncludeExtention)
 
-        ' A name exactly RestrictToCharNumbers long is still cut and marked, so the result can be
-        ' three characters longer than the limit.
-        If FN.Length >= RestrictToCharNumbers Then
+        ' Only a longer name is cut and marked, so the result can be three characters longer than
+        ' the limit.
+        If FN.Length > RestrictToCharNumbers Then
             Return FN.Substring(0, RestrictToCharNumbers) + "..."
         Else
             Return FN
@@ -58,7 +58,8 @@ Public Module Globalvar
             Return FilePath.Substring(FilePath.LastIndexOf("\") + 1)
         Else
             ' Takes the text between the last backslash and the last dot, so "C:\a\b.txt" gives
-            ' "b".
+            ' "b". A name with no dot after the last backslash is returned whole.
+            If FilePath.LastIndexOf(".") < FilePath.LastIndexOf("\") + 1 Then Return FilePath.Substring(FilePath.LastIndexOf("\") + 1)
             Return FilePath.Substring(FilePath.LastIndexOf("\") + 1, FilePath.LastIndexOf(".") - (FilePath.LastIndexOf("\") + 1))
         End If
     End Function

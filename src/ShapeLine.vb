@@ -25,13 +25,13 @@ Imports System.Drawing.Drawing2D
         Try
             ' The path is widened with a pen of the same width and caps, so the clickable area
             ' matches the drawn stroke, arrowheads included.
-            Dim p As New GraphicsPath
-            Dim pn As New Pen(Color, penwidth)
-            pn.StartCap = StartCapDesign
-            pn.EndCap = EndCapDesign
-            p.AddLine(startx, starty, endx, endy)
-            p.Widen(pn)
-            Return (p.IsVisible(pointxy))
+            Using p As New GraphicsPath, pn As New Pen(Color, penwidth)
+                pn.StartCap = StartCapDesign
+                pn.EndCap = EndCapDesign
+                p.AddLine(startx, starty, endx, endy)
+                p.Widen(pn)
+                Return (p.IsVisible(pointxy))
+            End Using
         Catch ex As Exception
             Return False
         End Try

@@ -28,6 +28,7 @@ Imports System.Drawing.Drawing2D
                 ' ShadowOffset and painted first so the text covers it.
                 Dim brushtrans As Brush = New SolidBrush(Color.FromArgb(128, 0, 0, 0))
                 graphics.DrawString(TextStore, FontStore, brushtrans, startx + ShadowOffset, starty + ShadowOffset)
+                brushtrans.Dispose()
             End If
 
             If GradHoriz Then
@@ -53,14 +54,16 @@ Imports System.Drawing.Drawing2D
 
         ' returns whether the text contains the current point
         Try
-            Dim graphPath As New GraphicsPath()
-            Dim pointdraw As New Point(startx, starty)
+            Using graphPath As New GraphicsPath()
+                Dim pointdraw As New Point(startx, starty)
 
-            ' Only points on the letter shapes count, so gaps between letters and holes inside
-            ' them miss.
-            graphPath.AddString(TextStore, FontStore.FontFamily, FontStore.Style, FontStore.Size, pointdraw, StringFormat.GenericTypographic)
+                ' Only points on the letter shapes count, so gaps between letters and holes inside
+                ' them miss. The path takes the size in pixels (96 to the inch) and Draw's default
+                ' format, so it lies on the drawn letters.
+                graphPath.AddString(TextStore, FontStore.FontFamily, FontStore.Style, FontStore.SizeInPoints * 96 / 72, pointdraw, StringFormat.GenericDefault)
 
-            Return (graphPath.IsVisible(pointxy))
+                Return (graphPath.IsVisible(pointxy))
+            End Using
 
         Catch ex As Exception
             Return False

@@ -100,6 +100,14 @@ Public Class frmAbout
       Me.Close()
    End Sub
 
+   Private Sub frmAbout_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+      ' The title-bar close and the keyboard close the box without OK, so the sound stops here too.
+      If activeegg = True Then
+         My.Computer.Audio.Stop()
+         activeegg = False
+      End If
+   End Sub
+
    Private Sub btnok_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnok.MouseDown
       If GUITheme = "blue" Then btnok.Image = My.Resources.GlossyButton_NormalBlue_DOWN
       If GUITheme = "green" Then btnok.Image = My.Resources.GlossyButton_NormalGreen_DOWN

@@ -398,6 +398,7 @@ Public Class frmDoc
 
                     g5.DrawLine(pen5, PrevPointx, PrevPointy, e.X, e.Y)
                     pen5.Dispose()
+                    g5.Dispose()
                     PrevPointx = e.X
                     PrevPointy = e.Y
                 End If
@@ -718,19 +719,23 @@ Public Class frmDoc
             ' bitmap is copied over it at the end of this paint.
             RenderWaitShow()
             ' Draw the graphics in the canvas
+            Dim oldpicgraphics As Bitmap = picgraphics
             picgraphics = New Bitmap(Me.ClientSize.Width, Me.ClientSize.Height)
+            oldpicgraphics.Dispose()
 
             Dim grafx As Graphics = Graphics.FromImage(picgraphics)
 
 
-            grafx.FillRectangle(New SolidBrush(Me.BackColor), New Rectangle(0, 0, Me.ClientSize.Width, Me.ClientSize.Height))
+            grafx.Clear(Me.BackColor)
 
 
             frmMain.PrgBar1.Visible = True
             frmMain.PrgBar1.Maximum = MainDoc.GraphicsItems.Count
 
             For Each graphic As GraphicsItem In MainDoc.GraphicsItems
-                If e.ClipRectangle.IntersectsWith(graphic.RectangleShape) Then
+                ' Every item in the window is drawn, not only those in the clip, because the
+                ' drag previews copy this bitmap over the whole window.
+                If Me.ClientRectangle.IntersectsWith(graphic.RectangleShape) Then
                     graphic.Draw(grafx)
                     ' The clamp holds Value at one below Maximum, because setting Value above
                     ' Maximum throws ArgumentOutOfRangeException. With no items the loop never
@@ -817,6 +822,9 @@ Public Class frmDoc
             End If
             SuspendRenderNotificationBox = False
         Catch ex As Exception
+            ' A failed save keeps the document open, so its drawing is not lost.
+            SuspendRenderNotificationBox = False
+            e.Cancel = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OKOnly)
         End Try
 
@@ -904,6 +912,8 @@ Handles MyBase.Load
     End Sub
 
     Public Sub cursor_reset()
+        ' A tool cursor made on an earlier call is released once another cursor replaces it.
+        Dim OldCursor As Cursor = Me.Cursor
         Try
             UpdateColorsandValues()
             ' speccur takes precedence over everything else. Otherwise the tool cursors appear
@@ -913,31 +923,38 @@ Handles MyBase.Load
                 Dim This_Cursor As New Bitmap(My.Resources.ThreeBoard2006Logo32)
                 Dim hIcon As IntPtr = This_Cursor.GetHicon()
                 Me.Cursor = New Cursor(hIcon)
+                This_Cursor.Dispose()
                 Exit Sub
             ElseIf frmMain.ShapeCirclePress = True And My.Settings.StandardCursorSet = True Then
                 Dim This_Cursor As New Bitmap(My.Resources.elipsecur)
                 Dim hIcon As IntPtr = This_Cursor.GetHicon()
                 Me.Cursor = New Cursor(hIcon)
+                This_Cursor.Dispose()
             ElseIf frmMain.ShapeRectanglePress = True And My.Settings.StandardCursorSet = True Then
                 Dim This_Cursor As New Bitmap(My.Resources.sqrcur)
                 Dim hIcon As IntPtr = This_Cursor.GetHicon()
                 Me.Cursor = New Cursor(hIcon)
+                This_Cursor.Dispose()
             ElseIf frmMain.ShapeImagePress = True And My.Settings.StandardCursorSet = True Then
                 Dim This_Cursor As New Bitmap(My.Resources.imgcur)
                 Dim hIcon As IntPtr = This_Cursor.GetHicon()
                 Me.Cursor = New Cursor(hIcon)
+                This_Cursor.Dispose()
             ElseIf frmMain.ShapeTextPress = True And My.Settings.StandardCursorSet = True Then
                 Dim This_Cursor As New Bitmap(My.Resources.textcur)
                 Dim hIcon As IntPtr = This_Cursor.GetHicon()
                 Me.Cursor = New Cursor(hIcon)
+                This_Cursor.Dispose()
             ElseIf frmMain.PenMainPress = True And frmMain.SLine.Checked = True And My.Settings.StandardCursorSet = True Then
                 Dim This_Cursor As New Bitmap(My.Resources.linecur)
                 Dim hIcon As IntPtr = This_Cursor.GetHicon()
                 Me.Cursor = New Cursor(hIcon)
+                This_Cursor.Dispose()
             ElseIf frmMain.PenEraserPress = True And frmMain.SLine.Checked = True And My.Settings.StandardCursorSet = True Then
                 Dim This_Cursor As New Bitmap(My.Resources.erasercur)
                 Dim hIcon As IntPtr = This_Cursor.GetHicon()
                 Me.Cursor = New Cursor(hIcon)
+                This_Cursor.Dispose()
             ElseIf frmMain.PenMainPress = True And My.Settings.StandardCursorSet = True Then
                 ' The cursor is a disk as wide as the line width, in the tmpcol colour. The
                 ' ellipse is one pixel smaller so its edge fits inside the bitmap. A width of
@@ -951,6 +968,7 @@ Handles MyBase.Load
                 Dim penhandle As IntPtr = tempbmp.GetHicon()
                 tempg.Dispose()
                 Me.Cursor = New Cursor(penhandle)
+                tempbmp.Dispose()
             ElseIf frmMain.PenEraserPress = True And My.Settings.StandardCursorSet = True Then
                 Dim tempbmp As New Bitmap(CInt(frmMain.LineWidthSelector.Value), CInt(frmMain.LineWidthSelector.Value))
                 Dim tempg As Graphics = Graphics.FromImage(tempbmp)
@@ -962,12 +980,15 @@ Handles MyBase.Load
                 Dim penhandle As IntPtr = tempbmp.GetHicon()
                 tempg.Dispose()
                 Me.Cursor = New Cursor(penhandle)
+                tempbmp.Dispose()
             Else
                 Me.Cursor = Cursors.Cross
             End If
 
         Catch ex As Exception
             Me.Cursor = Cursors.Cross
+        Finally
+            If OldCursor IsNot Cursors.Cross AndAlso OldCursor IsNot Me.Cursor Then OldCursor.Dispose()
         End Try
     End Sub
 
@@ -989,8 +1010,10 @@ Handles MyBase.Load
         If My.Settings.RenderBoxShow = True And SuspendRenderNotificationBox = False Then
             Dim tmprbox As Graphics = Me.CreateGraphics
             Dim tmprbitmap As Bitmap = My.Resources.RenderWait
-            tmprbox.DrawImage(tmprbitmap, New Rectangle(Me.Width / 2 - My.Resources.RenderWait.Width / 2, Me.Height / 2 - My.Resources.RenderWait.Height _
-                , My.Resources.RenderWait.Width, My.Resources.RenderWait.Height))
+            tmprbox.DrawImage(tmprbitmap, New Rectangle(Me.Width / 2 - tmprbitmap.Width / 2, Me.Height / 2 - tmprbitmap.Height _
+                , tmprbitmap.Width, tmprbitmap.Height))
+            tmprbitmap.Dispose()
+            tmprbox.Dispose()
         End If
     End Sub
 

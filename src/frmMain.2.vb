@@ -62,6 +62,9 @@ Partial Public Class frmMain
             SquareSize2 = False
             Refresh()
         Catch ex As Exception
+            SuspendRenderNotificationBox = False
+            SquareSize = False
+            SquareSize2 = False
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub
@@ -144,6 +147,9 @@ Partial Public Class frmMain
                 currentchildform.Refresh()
             End If
         Catch ex As Exception
+            SuspendRenderNotificationBox = False
+            SquareSize = False
+            SquareSize2 = False
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
     End Sub

@@ -118,7 +118,7 @@ Partial Public Class frmMain
         Try
             FontBuffer = My.Settings.fontstore
 
-            txtFont.Text = FontBuffer.Name & ", " & FontBuffer.SizeInPoints & "pt, Bold"
+            txtFont.Text = FontBuffer.Name & ", " & FontBuffer.SizeInPoints & "pt" & If(FontBuffer.Bold, ", Bold", "") & If(FontBuffer.Italic, ", Italic", "")
         Catch ex As Exception
             ' A failure to restore the font is reported, but loading carries on.
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "3Board 2006")

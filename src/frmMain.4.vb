@@ -117,6 +117,7 @@ Partial Public Class frmMain
             SquareSize2 = False
             Me.Refresh()
         Catch exc As Exception
+            SuspendRenderNotificationBox = False
             MsgBox(exc.Message)
 
         End Try
@@ -277,6 +278,7 @@ Partial Public Class frmMain
                     grafobj.Draw(g)
                 Next
             End If
+            g.Dispose()
             If scaled = True Then
                 ' PaperSize is given in portrait terms whatever the orientation, so in landscape
                 ' its Height is the page width. Sizes are in hundredths of an inch.
@@ -307,6 +309,7 @@ Partial Public Class frmMain
 
                     ' Exactly one page is printed in every branch. Anything beyond that page is
                     ' not printed.
+                    printerbuffer.Dispose()
                     ev.HasMorePages = False
                     Return
                 Else
@@ -329,6 +332,7 @@ Partial Public Class frmMain
                         ev.Graphics.DrawImage(printerbuffer, destrecnoborder)
                     End If
 
+                    printerbuffer.Dispose()
                     ev.HasMorePages = False
                     Return
                 End If
@@ -341,6 +345,7 @@ Partial Public Class frmMain
                     ev.Graphics.DrawImage(printerbuffer, 0, 0)
                 End If
 
+                printerbuffer.Dispose()
                 ev.HasMorePages = False
                 Return
             End If
@@ -372,10 +377,12 @@ Partial Public Class frmMain
                 ' sends the pages to that preview, so a plain one is set again here.
                 PrintDoc.PrintController = New System.Drawing.Printing.StandardPrintController
                 PrintDialog1.ShowDialog()
+                PrintDialog1.Dispose()
                 SuspendRenderNotificationBox = False
             End If
             Me.Refresh()
         Catch exc As Exception
+            SuspendRenderNotificationBox = False
             MsgBox(exc.Message, MsgBoxStyle.Information)
 
         End Try
@@ -519,8 +526,8 @@ Partial Public Class frmMain
                 Me.Refresh()
                 Return
             End If
-            frmTextPreview.ShowDialog()
             frmTextPreview.SetText(txtText.Text, FontBuffer, ColorMain1.BackColor, ColorMain2.BackColor, GradHoz.Checked, Sshadow.Checked)
+            frmTextPreview.ShowDialog()
 
             SuspendRenderNotificationBox = False
             Me.Refresh()
@@ -555,6 +562,7 @@ Partial Public Class frmMain
 
                 ImagePreview1.Image = bm.Clone
                 txtimg.Text = opd.FileName
+                bm.Dispose()
                 bm = Nothing
 
             End If
@@ -562,8 +570,9 @@ Partial Public Class frmMain
             clickno = "0"
             Me.Refresh()
         Catch exc As Exception
-            ' clickno is reset on failure as well, matching the success path.
+            ' clickno and the flag are reset on failure as well, matching the success path.
             clickno = "0"
+            SuspendRenderNotificationBox = False
             MsgBox(exc.Message, MsgBoxStyle.Exclamation, "3Board Graphics Engine")
         End Try
     End Sub

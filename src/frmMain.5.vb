@@ -239,6 +239,7 @@ Partial Public Class frmMain
                 savegraph.Dispose()
 
                 savebitmap.Save(savedialog.FileName, ImageFormat.Bmp)
+                savebitmap.Dispose()
 
             End If
 
@@ -254,6 +255,7 @@ Partial Public Class frmMain
 
         Catch ex As Exception
             clickno = "0"
+            SuspendRenderNotificationBox = False
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "3Board Graphics Engine")
         End Try
 

@@ -137,6 +137,7 @@ Partial Public Class frmMain
             ' the bitmap or the label.
             Dim r As New Rectangle(0, 0, 27, 20)
             g.DrawImage(img, r)
+            img.Dispose()
         Catch ex As Exception
 
         End Try
@@ -206,6 +207,7 @@ Partial Public Class frmMain
             Dim img As Bitmap = My.Resources.ColorPickerButtonTOPGLOW
             Dim r As New Rectangle(0, 0, 27, 20)
             g.DrawImage(img, r)
+            img.Dispose()
         Catch ex As Exception
 
         End Try

@@ -323,6 +323,8 @@ Public Class frmOptions
                 My.Computer.FileSystem.DeleteFile(Application.StartupPath & "\updattemp1.up")
             End If
         Catch ex As Exception
+            ' Closes the update files that a failed Input left open, so the next check can open them.
+            FileClose()
 
             Prog_Server.Value = 0
             Prog_Desc.Text = ""
@@ -394,7 +396,7 @@ Public Class frmOptions
             x.ContentType = "document/3BoardFile"
             x.FullName = "3Board Document File"
             x.ProperName = "BPD File"
-            x.AddCommand("open", Application.StartupPath & "\iBoard.exe %1")
+            x.AddCommand("open", """" & Application.StartupPath & "\iBoard.exe"" ""%1""")
             x.IconPath = Application.StartupPath & "\3Board_res.dll"
             x.IconIndex = 1
             x.Create()

@@ -62,6 +62,7 @@ Public Class frmTextPreview
                 ' Drawn before the gradient text so the text sits on top. Alpha 128 makes the
                 ' shadow half transparent.
                 myGraphics.DrawString(buffertext, bufferfont, aBrush, CSng(10 + frmMain.numOffset.Value), CSng(10 + frmMain.numOffset.Value))
+                aBrush.Dispose()
             End If
 
             If bufferhoriz = True Then
@@ -79,6 +80,7 @@ Public Class frmTextPreview
                 'clean up
                 aBrush.Dispose()
             End If
+            myGraphics.Dispose()
 
         Catch exmr As Exception
             MsgBox(exmr.Message, MsgBoxStyle.Exclamation, "3Board Graphics Engine")

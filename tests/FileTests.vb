@@ -62,6 +62,19 @@ Public Class FileTests
         Assert.True(New IO.FileInfo(path).Length > 0)
         Assert.EndsWith(IO.Path.GetFileName(path), Ui(Function() doc.Text))
         Assert.False(Ui(Function() doc.IsDirty))
+        ' A save that fails (a name too long for the file system) is reported, and painting is not held back.
+        UiAsync(Sub() Program.Main().SaveToolStripMenuItem.PerformClick())
+        ChooseFile(NewPath(New String("a"c, 300) & ".bpd"))
+        Answer("OK")
+        Finish()
+        Assert.False(iBoard.Globalvar.SuspendRenderNotificationBox)
+        Assert.EndsWith(IO.Path.GetFileName(path), Ui(Function() doc.Text))
+    End Sub
+
+    <Fact>
+    Public Sub TitlesTakeTheFileNameAfterTheLastBackslash()
+        Assert.Equal("drawing", iBoard.Globalvar.ParseFileName("C:\my.docs\drawing"))
+        Assert.Equal("drawing", iBoard.Globalvar.ParseFileName("C:\docs\drawing.bpd"))
     End Sub
 
     <Fact>
@@ -85,6 +98,14 @@ Public Class FileTests
         Assert.Equal("Unexpected file format", Answer("OK"))
         Finish()
         Assert.Same(opened, ActiveDoc())
+        ' A .bpd file that is no drawing shows the reader's error, and painting is not held back.
+        Dim broken = NewPath("broken.bpd")
+        IO.File.WriteAllText(broken, "not a drawing")
+        UiAsync(Sub() Program.Main().OpenToolStripMenuItem.PerformClick())
+        ChooseFile(broken)
+        Answer("OK")
+        Finish()
+        Assert.False(iBoard.Globalvar.SuspendRenderNotificationBox)
     End Sub
 
     <Fact>
@@ -105,6 +126,13 @@ Public Class FileTests
         Drag("ShapeCircle", 50, 50, 80, 80, 150, 120)
         Dim doc2 = ActiveDoc()
         Dim path = NewPath("closed.bpd")
+        ' A save that fails keeps the document open.
+        UiAsync(AddressOf doc2.Close)
+        Answer("Yes")
+        ChooseFile(NewPath(New String("a"c, 300) & ".bpd"))
+        Answer("OK")
+        Finish()
+        Assert.Equal("False 1", Ui(Function() doc2.IsDisposed & " " & doc2.GetDocument().GraphicsItems.Count))
         UiAsync(AddressOf doc2.Close)
         Answer("Yes")
         ChooseFile(path)

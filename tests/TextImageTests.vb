@@ -76,6 +76,33 @@ Public Class TextImageTests
     End Sub
 
     <Fact>
+    Public Sub TextHitAreaLiesOnTheDrawnLetters()
+        Dim main = StartWithNewDocument()
+        Dim doc = ActiveDoc()
+        ClickControl(main, "ShapeText") : Finish()
+        Ui(Sub()
+               main.txtText.Text = "HELLO"
+               main.Sshadow.Checked = False
+           End Sub)
+        Drag(doc, 40, 50, 120, 100) : Finish()
+        Dim t = Items(doc).Single()
+        Ui(Sub() doc.Refresh())
+        Dim ink As New List(Of Point), hit As New List(Of Point)
+        Ui(Sub()
+               For x = 110 To 300
+                   For y = 90 To 160
+                       If doc.picgraphics.GetPixel(x, y).ToArgb() <> Color.White.ToArgb() Then ink.Add(New Point(x, y))
+                       If t.ContainsPoint(New Point(x, y)) Then hit.Add(New Point(x, y))
+                   Next
+               Next
+           End Sub)
+        ' The hit area spans the drawn letters, to the pixel or two that antialiasing adds.
+        Dim edges = Function(ps As List(Of Point)) {ps.Min(Function(p) p.X), ps.Min(Function(p) p.Y), ps.Max(Function(p) p.X), ps.Max(Function(p) p.Y)}
+        Dim drawn = edges(ink), hits = edges(hit)
+        Assert.All({0, 1, 2, 3}, Sub(k) Assert.InRange(hits(k) - drawn(k), -2, 2))
+    End Sub
+
+    <Fact>
     Public Sub TextPreviewShowsTheTypedText()
         Dim main = StartWithNewDocument()
         ClickControl(main, "ShapeText") : Finish()
@@ -83,7 +110,8 @@ Public Class TextImageTests
         ClickControl(main, "btntxtpreview")
         Dim pv = CType(WaitForForm("frmTextPreview"), iBoard.frmTextPreview)
         Assert.True(Ui(Function() pv.Modal))
-        Ui(Sub() pv.Refresh()) ' under Xvfb here a modal form gets no first paint by itself
+        ' Under Xvfb here a modal form gets no first paint by itself: the text and size come from
+        ' the SetText call made before the dialog is shown.
         Assert.Equal("Preview me", Ui(Function() pv.labsizer.Text))
         Assert.Equal(Ui(Function() pv.labsizer.Width + 40 + 2), Ui(Function() pv.Width))
         UiAsync(Sub() Raise(pv, "OnClick", EventArgs.Empty))

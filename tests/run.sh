@@ -11,6 +11,8 @@ lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups
 lpadmin -d PDF
 dotnet build stubs/UpdateServer/UpdateServer.vbproj
 dotnet build tests/iBoard.Tests.vbproj
+# Mono's file dialog falls back to the desktop folder after a name too long for a path.
+mkdir -p ~/Desktop
 export MONO_IOMAP=all http_proxy=http://127.0.0.1:18771/
 xvfb-run -a -s "-screen 0 1280x1024x24" mono \
   "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
