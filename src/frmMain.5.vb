@@ -643,7 +643,9 @@ Partial Public Class frmMain
             Dim gphBlock As Graphics = Graphics.FromImage(bmpBlock)
 
             'Fill It With The Solid Color
-            gphBlock.FillRectangle(New SolidBrush(BlockColor), New Rectangle(0, 0, BlockSize.Width, BlockSize.Height))
+            Dim brushBlock As New SolidBrush(BlockColor)
+            gphBlock.FillRectangle(brushBlock, New Rectangle(0, 0, BlockSize.Width, BlockSize.Height))
+            brushBlock.Dispose()
             gphBlock.Dispose()
 
             Return bmpBlock
@@ -705,10 +707,13 @@ Partial Public Class frmMain
         Try
             With e.Graphics
                 ' A 15 by 10 swatch is drawn at (6,5) and the 27 by 20 glow is drawn over it. A
-                ' new bitmap is built on every paint. If the block image fails, DrawImage throws
-                ' and the error is ignored, so a paint error does not repeat a message box.
-                .DrawImage(SolidBlockImage(BorderColorBuffer, New Size(15, 10)), New Rectangle(6, 5, 15, 10))
-                .DrawImage(My.Resources.ColorPickerButtonTOPGLOW, New Rectangle(0, 0, 27, 20))
+                ' new bitmap is built and disposed on every paint. If the block image fails,
+                ' DrawImage throws and the error is ignored, so a paint error does not repeat a
+                ' message box.
+                Using swatch As Bitmap = SolidBlockImage(BorderColorBuffer, New Size(15, 10)), glow As Bitmap = My.Resources.ColorPickerButtonTOPGLOW
+                    .DrawImage(swatch, New Rectangle(6, 5, 15, 10))
+                    .DrawImage(glow, New Rectangle(0, 0, 27, 20))
+                End Using
             End With
         Catch ex As Exception
             'DONT THROW AN ERROR
