@@ -86,9 +86,9 @@ Public Class TextImageTests
            End Sub)
         Drag(doc, 40, 50, 120, 100) : Finish()
         Dim t = Items(doc).Single()
-        Ui(Sub() doc.Refresh())
         Dim ink As New List(Of Point), hit As New List(Of Point)
         Ui(Sub()
+               doc.Refresh()
                For x = 110 To 300
                    For y = 90 To 160
                        If doc.picgraphics.GetPixel(x, y).ToArgb() <> Color.White.ToArgb() Then ink.Add(New Point(x, y))
