@@ -49,15 +49,14 @@ Partial Public Class frmMain
         btnBorderColor.Refresh()
     End Sub
     ''' <summary>
-    ''' Shows the pressed image. The green resource is named ColorPickerButtonDOWN_GEEN in every
-    ''' DOWN handler, so renaming that resource means changing all three handlers.
+    ''' Shows the pressed image.
     ''' </summary>
     Private Sub btnBorderColor_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnBorderColor.MouseDown
         If GetGUIVars.GUITheme = "blue" Then
             btnBorderColor.Image = My.Resources.ColorPickerButtonDOWN_BLUE
         End If
         If GetGUIVars.GUITheme = "green" Then
-            btnBorderColor.Image = My.Resources.ColorPickerButtonDOWN_GEEN
+            btnBorderColor.Image = My.Resources.ColorPickerButtonDOWN_GREEN
         End If
         If GetGUIVars.GUITheme = "silver" Then
             btnBorderColor.Image = My.Resources.ColorPickerButtonDOWN
@@ -75,7 +74,7 @@ Partial Public Class frmMain
             btnImageOpen.Image = My.Resources.ColorPickerButtonDOWN_BLUE
         End If
         If GetGUIVars.GUITheme = "green" Then
-            btnImageOpen.Image = My.Resources.ColorPickerButtonDOWN_GEEN
+            btnImageOpen.Image = My.Resources.ColorPickerButtonDOWN_GREEN
         End If
         If GetGUIVars.GUITheme = "silver" Then
             btnImageOpen.Image = My.Resources.ColorPickerButtonDOWN
@@ -149,7 +148,7 @@ Partial Public Class frmMain
             btnFont.Image = My.Resources.ColorPickerButtonDOWN_BLUE
         End If
         If GetGUIVars.GUITheme = "green" Then
-            btnFont.Image = My.Resources.ColorPickerButtonDOWN_GEEN
+            btnFont.Image = My.Resources.ColorPickerButtonDOWN_GREEN
         End If
         If GetGUIVars.GUITheme = "silver" Then
             btnFont.Image = My.Resources.ColorPickerButtonDOWN

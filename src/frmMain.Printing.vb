@@ -369,7 +369,7 @@ Partial Public Class frmMain
                 PrintDialog1 = New PrintPreviewDialog
                 PrintDialog1.Document = PrintDoc
                 PrintDialog1.WindowState = FormWindowState.Maximized
-                PrintDialog1.Icon = My.Resources.myTest8
+                PrintDialog1.Icon = My.Resources.PrintPreviewIcon
                 PrintDialog1.Text = "3Board 2006 - Print Preview"
                 ' The preview renders through the same PrintPage handler, so it uses the options
                 ' just set in PrintSet.

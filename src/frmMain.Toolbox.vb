@@ -357,7 +357,7 @@ Partial Public Class frmMain
                 PenEraser.Image = My.Resources.erasergreendown
             End If
             If GetGUIVars.GUITheme = "silver" Then
-                PenEraser.Image = My.Resources.erasersilverdoen
+                PenEraser.Image = My.Resources.erasersilverdown
             End If
         End If
         If ShapeCirclePress = True Then

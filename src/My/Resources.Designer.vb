@@ -151,9 +151,9 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property ColorPickerButtonDOWN_GEEN() As System.Drawing.Bitmap
+        Friend ReadOnly Property ColorPickerButtonDOWN_GREEN() As System.Drawing.Bitmap
             Get
-                Return GetBitmap("ColorPickerButtonDOWN_GEEN")
+                Return GetBitmap("ColorPickerButtonDOWN_GREEN")
             End Get
         End Property
 
@@ -331,9 +331,9 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property erasersilverdoen() As System.Drawing.Bitmap
+        Friend ReadOnly Property erasersilverdown() As System.Drawing.Bitmap
             Get
-                Return GetBitmap("erasersilverdoen")
+                Return GetBitmap("erasersilverdown")
             End Get
         End Property
 
@@ -529,9 +529,9 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property myTest8() As System.Drawing.Icon
+        Friend ReadOnly Property PrintPreviewIcon() As System.Drawing.Icon
             Get
-                Return GetIcon("myTest8")
+                Return GetIcon("PrintPreviewIcon")
             End Get
         End Property
 
