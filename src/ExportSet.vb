@@ -140,7 +140,7 @@ Public Class ExportSet
         CustomValuePanel.Visible = selSizeMode03.Checked
     End Sub
 
-    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picDiaImage.Click
+    Private Sub picDiaImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picDiaImage.Click
 
     End Sub
 End Class

@@ -161,7 +161,7 @@ Public Class frmAbout
       Afterroll.Enabled = False
    End Sub
 
-   Private Sub Label4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCredits.Click
+   Private Sub btnCredits_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCredits.Click
       labProdName.Visible = False
       labCRight2.Visible = False
       labAuthor.Visible = False
@@ -176,7 +176,7 @@ Public Class frmAbout
       Afterroll.Enabled = False
    End Sub
 
-   Private Sub Label4_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnCredits.MouseDown
+   Private Sub btnCredits_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnCredits.MouseDown
       ' The Credits button always uses the silver images, whatever the theme.
       btnCredits.Image = My.Resources.GlossyButton_NormalLSilver_DOWN
    End Sub

@@ -860,7 +860,7 @@ Handles Me.KeyUp
 
     End Sub
 
-    Private Sub ScribbleView_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub frmDoc_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) _
 Handles MyBase.Load
         Me.Icon = My.Resources.ThreeBoardFile
         Me.Cursor = Cursors.Cross

@@ -112,7 +112,7 @@ Partial Public Class frmMain
         Return documentCount
     End Function
 
-    Public Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click, SaveToolStripButton.Click
+    Public Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click, SaveToolStripButton.Click
         Try
             Dim currentchildform As frmDoc = Me.ActiveMdiChild
 
@@ -154,7 +154,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub ExitToolsStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Try
             ' Close all child forms of the parent.
             Dim ChildForm As Form
@@ -184,7 +184,7 @@ Partial Public Class frmMain
         Me.LayoutMdi(MdiLayout.Cascade)
     End Sub
 
-    Private Sub TileVerticleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TileVerticalToolStripMenuItem.Click
+    Private Sub TileVerticalToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TileVerticalToolStripMenuItem.Click
         Me.LayoutMdi(MdiLayout.TileVertical)
     End Sub
 

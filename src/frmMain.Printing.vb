@@ -411,7 +411,7 @@ Partial Public Class frmMain
         sortouttools()
         Me.Refresh()
     End Sub
-    Private Sub HelpMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContentsToolStripMenuItem.Click
+    Private Sub ContentsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContentsToolStripMenuItem.Click
         Try
             ' The help page is opened through the system's default handler. Any failure shows a
             ' fixed message instead of the exception text.
@@ -425,7 +425,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub cyvoliowebsiteWebsiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cyvoliowebsiteToolStripMenuItem.Click
+    Private Sub cyvoliowebsiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cyvoliowebsiteToolStripMenuItem.Click
         Try
             System.Diagnostics.Process.Start("http://www.boardsoftware.example/")
         Catch exc As Exception

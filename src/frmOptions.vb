@@ -467,7 +467,7 @@ Public Class frmOptions
 
     End Sub
 
-    Private Sub TabPage3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPageUpdate.Click
+    Private Sub TabPageUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPageUpdate.Click
 
     End Sub
 
