@@ -244,14 +244,13 @@ Public Class frmDoc
 
                 tmppen.DashStyle = Drawing2D.DashStyle.Dash
 
-                Dim tk5 As New Rectangle(startpointx, startpointy, endpointx, endpointy)
-                Dim g5 As Graphics = Me.CreateGraphics()
-                g5.SmoothingMode = SmoothingMode.AntiAlias
+                Dim tmpgraphics2 As Graphics = Me.CreateGraphics()
+                tmpgraphics2.SmoothingMode = SmoothingMode.AntiAlias
 
-                g5.DrawImageUnscaled(picgraphics, New Point(0, 0))
-                g5.DrawLine(tmppen, startpointx, startpointy, endpointx2, endpointy2)
+                tmpgraphics2.DrawImageUnscaled(picgraphics, New Point(0, 0))
+                tmpgraphics2.DrawLine(tmppen, startpointx, startpointy, endpointx2, endpointy2)
                 tmppen.Dispose()
-                g5.Dispose()
+                tmpgraphics2.Dispose()
                 Exit Sub
             End If
 
@@ -291,7 +290,6 @@ Public Class frmDoc
                 Exit Sub
             End If
 
-            Dim dirty As Rectangle = New Rectangle(0, 0, 0, 0)
             PrevPointx = e.X
             PrevPointy = e.Y
 
@@ -380,25 +378,23 @@ Public Class frmDoc
                         tmpcol = GraphicRightColor
                     End If
 
-                    Dim tmpcol2 As Color = GraphicRightColor
-
                     ' Each move adds one segment from the previous point to the cursor and
                     ' draws it straight to the screen. That drawing lasts only until the next
                     ' paint; the stored PathLine appears once OnMouseUp invalidates.
                     TempPath.AddLine(New Point(PrevPointx, PrevPointy), New Point(e.X, e.Y))
-                    Dim pen5 As New Pen(tmpcol, GraphicSize)
+                    Dim tmppen As New Pen(tmpcol, GraphicSize)
 
-                    pen5.EndCap = LineCap.Round
-                    pen5.StartCap = LineCap.Round
+                    tmppen.EndCap = LineCap.Round
+                    tmppen.StartCap = LineCap.Round
 
 
-                    Dim g5 As Graphics = Me.CreateGraphics()
+                    Dim tmpgraphics2 As Graphics = Me.CreateGraphics()
 
-                    g5.SmoothingMode = SmoothingMode.AntiAlias
+                    tmpgraphics2.SmoothingMode = SmoothingMode.AntiAlias
 
-                    g5.DrawLine(pen5, PrevPointx, PrevPointy, e.X, e.Y)
-                    pen5.Dispose()
-                    g5.Dispose()
+                    tmpgraphics2.DrawLine(tmppen, PrevPointx, PrevPointy, e.X, e.Y)
+                    tmppen.Dispose()
+                    tmpgraphics2.Dispose()
                     PrevPointx = e.X
                     PrevPointy = e.Y
                 End If
@@ -469,10 +465,9 @@ Public Class frmDoc
                         TempPath.PathPoints)
                     End If
 
-                    Dim graphic As GraphicsItem = pline
-                    If Not graphic Is Nothing Then
-                        MainDoc.GraphicsItems.Add(graphic)
-                        AddItemToUndo(graphic)
+                    If Not pline Is Nothing Then
+                        MainDoc.GraphicsItems.Add(pline)
+                        AddItemToUndo(pline)
                         TempPath = New GraphicsPath
                         Me.Invalidate()
                         Exit Sub
@@ -496,21 +491,20 @@ Public Class frmDoc
                 If e.Button = Windows.Forms.MouseButtons.Right Then
                     tmpcol2 = GraphicLeftColor
                 End If
-                Dim sillyob As New ShapeRectangle
+                Dim shape As New ShapeRectangle
 
                 ' The square lock uses the width for both sides, so a drag of 80 across and 30
                 ' down stores 80 by 80.
                 If frmMain.SquareSize = True Then
-                    sillyob.SetValues(startpointxstatic, startpointystatic, endpointx, endpointx, GraphicSizeShape, frmMain.SBorder.Checked, frmMain.GradHoz.Checked, tmpcol, tmpcol2, "", Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.GShapeRectangle, Nothing)
+                    shape.SetValues(startpointxstatic, startpointystatic, endpointx, endpointx, GraphicSizeShape, frmMain.SBorder.Checked, frmMain.GradHoz.Checked, tmpcol, tmpcol2, "", Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.GShapeRectangle, Nothing)
                 Else
-                    sillyob.SetValues(startpointx, startpointy, endpointx, endpointy, GraphicSizeShape, frmMain.SBorder.Checked, frmMain.GradHoz.Checked, tmpcol, tmpcol2, "", Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.GShapeRectangle, Nothing)
+                    shape.SetValues(startpointx, startpointy, endpointx, endpointy, GraphicSizeShape, frmMain.SBorder.Checked, frmMain.GradHoz.Checked, tmpcol, tmpcol2, "", Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.GShapeRectangle, Nothing)
                 End If
-                sillyob.BorderColor = frmMain.BorderColorBuffer
-                Dim mgraphic As GraphicsItem = sillyob
+                shape.BorderColor = frmMain.BorderColorBuffer
 
-                If Not mgraphic Is Nothing Then
-                    MainDoc.GraphicsItems.Add(mgraphic)
-                    AddItemToUndo(mgraphic)
+                If Not shape Is Nothing Then
+                    MainDoc.GraphicsItems.Add(shape)
+                    AddItemToUndo(shape)
                     Me.Invalidate()
                     Exit Sub
                 End If
@@ -523,17 +517,16 @@ Public Class frmDoc
                 If e.Button = Windows.Forms.MouseButtons.Right Then
                     tmpcol2 = GraphicLeftColor
                 End If
-                Dim sillyob As New ShapeCircle
+                Dim shape As New ShapeCircle
                 If frmMain.SquareSize = True Then
-                    sillyob.SetValues(startpointx, startpointy, endpointx, endpointx, GraphicSizeShape, frmMain.SBorder.Checked, frmMain.GradHoz.Checked, tmpcol, tmpcol2, "", Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.GShapeEllipse, Nothing)
+                    shape.SetValues(startpointx, startpointy, endpointx, endpointx, GraphicSizeShape, frmMain.SBorder.Checked, frmMain.GradHoz.Checked, tmpcol, tmpcol2, "", Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.GShapeEllipse, Nothing)
                 Else
-                    sillyob.SetValues(startpointx, startpointy, endpointx, endpointy, GraphicSizeShape, frmMain.SBorder.Checked, frmMain.GradHoz.Checked, tmpcol, tmpcol2, "", Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.GShapeEllipse, Nothing)
+                    shape.SetValues(startpointx, startpointy, endpointx, endpointy, GraphicSizeShape, frmMain.SBorder.Checked, frmMain.GradHoz.Checked, tmpcol, tmpcol2, "", Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.GShapeEllipse, Nothing)
                 End If
-                sillyob.BorderColor = frmMain.BorderColorBuffer
-                Dim mgraphic As GraphicsItem = sillyob
-                If Not mgraphic Is Nothing Then
-                    MainDoc.GraphicsItems.Add(mgraphic)
-                    AddItemToUndo(mgraphic)
+                shape.BorderColor = frmMain.BorderColorBuffer
+                If Not shape Is Nothing Then
+                    MainDoc.GraphicsItems.Add(shape)
+                    AddItemToUndo(shape)
                     Me.Invalidate()
                     Exit Sub
                 End If
@@ -585,19 +578,18 @@ Public Class frmDoc
                 If e.Button = Windows.Forms.MouseButtons.Right Then
                     tmpcol2 = GraphicLeftColor
                 End If
-                Dim sillyob As New ShapeText
+                Dim shape As New ShapeText
 
                 ' Text is placed at the release point, not the press point, with zero size.
                 ' The fifth and sixth slots, which carry border width and border flag for
                 ' shapes, carry numOffset and Sshadow here.
-                sillyob.SetValues(e.X, e.Y, 0, 0, frmMain.numOffset.Value, frmMain.Sshadow.Checked, frmMain.GradHoz.Checked, tmpcol, tmpcol2, frmMain.txtText.Text, frmMain.FontBuffer, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.GShapeText, Nothing)
-                sillyob.BorderColor = frmMain.BorderColorBuffer
-                Dim mgraphic As GraphicsItem = sillyob
+                shape.SetValues(e.X, e.Y, 0, 0, frmMain.numOffset.Value, frmMain.Sshadow.Checked, frmMain.GradHoz.Checked, tmpcol, tmpcol2, frmMain.txtText.Text, frmMain.FontBuffer, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.GShapeText, Nothing)
+                shape.BorderColor = frmMain.BorderColorBuffer
                 PrevPointx2 = 0
                 PrevPointy2 = 0
-                If Not mgraphic Is Nothing Then
-                    MainDoc.GraphicsItems.Add(mgraphic)
-                    AddItemToUndo(mgraphic)
+                If Not shape Is Nothing Then
+                    MainDoc.GraphicsItems.Add(shape)
+                    AddItemToUndo(shape)
                     Me.Invalidate()
                     Exit Sub
                 End If
@@ -632,18 +624,17 @@ Public Class frmDoc
                             tmpcol2 = GraphicLeftColor
                         End If
 
-                        Dim sillyob As New ShapeImage
+                        Dim shape As New ShapeImage
 
                         ' The height is scaleheight as left by the last preview in
                         ' DoTempBoundingPaint; it is not recomputed at release. The item keeps
                         ' ImageLocationBuffer, not BitmapBuffer.
-                        sillyob.SetValues(startpointx, startpointy, endpointx, scaleheight, GraphicSizeShape, frmMain.SBorder.Checked, frmMain.GradHoz.Checked, tmpcol, tmpcol2, frmMain.ImageLocationBuffer, Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.GShapeImage, Nothing)
-                        sillyob.BorderColor = frmMain.BorderColorBuffer
-                        Dim mgraphic As GraphicsItem = sillyob
+                        shape.SetValues(startpointx, startpointy, endpointx, scaleheight, GraphicSizeShape, frmMain.SBorder.Checked, frmMain.GradHoz.Checked, tmpcol, tmpcol2, frmMain.ImageLocationBuffer, Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.GShapeImage, Nothing)
+                        shape.BorderColor = frmMain.BorderColorBuffer
 
-                        If Not mgraphic Is Nothing Then
-                            MainDoc.GraphicsItems.Add(mgraphic)
-                            AddItemToUndo(mgraphic)
+                        If Not shape Is Nothing Then
+                            MainDoc.GraphicsItems.Add(shape)
+                            AddItemToUndo(shape)
                             Me.Invalidate()
                             Exit Sub
                         End If
@@ -656,15 +647,14 @@ Public Class frmDoc
                             tmpcol2 = GraphicLeftColor
                         End If
 
-                        Dim sillyob As New ShapeImage
+                        Dim shape As New ShapeImage
 
-                        sillyob.SetValues(startpointx, startpointy, endpointx, endpointy, GraphicSizeShape, frmMain.SBorder.Checked, frmMain.GradHoz.Checked, tmpcol, tmpcol2, frmMain.ImageLocationBuffer, Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.GShapeImage, Nothing)
-                        sillyob.BorderColor = frmMain.BorderColorBuffer
-                        Dim mgraphic As GraphicsItem = sillyob
+                        shape.SetValues(startpointx, startpointy, endpointx, endpointy, GraphicSizeShape, frmMain.SBorder.Checked, frmMain.GradHoz.Checked, tmpcol, tmpcol2, frmMain.ImageLocationBuffer, Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.GShapeImage, Nothing)
+                        shape.BorderColor = frmMain.BorderColorBuffer
 
-                        If Not mgraphic Is Nothing Then
-                            MainDoc.GraphicsItems.Add(mgraphic)
-                            AddItemToUndo(mgraphic)
+                        If Not shape Is Nothing Then
+                            MainDoc.GraphicsItems.Add(shape)
+                            AddItemToUndo(shape)
                             Me.Invalidate()
                             Exit Sub
                         End If
@@ -673,7 +663,7 @@ Public Class frmDoc
             End If
 
             If frmMain.SLine.Checked = True Then
-                Dim msillyobline As New ShapeLine
+                Dim shape As New ShapeLine
                 Dim tmpcol = GraphicLeftColor
 
                 If e.Button = Windows.Forms.MouseButtons.Right Then
@@ -681,16 +671,15 @@ Public Class frmDoc
                 End If
 
                 If frmMain.PenEraserPress = True Then
-                    msillyobline.SetValues(startpointx, startpointy, endpointx2, endpointy2, GraphicSize, False, False, tmpcol, tmpcol, "", Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.EraserStraightLine, Nothing)
+                    shape.SetValues(startpointx, startpointy, endpointx2, endpointy2, GraphicSize, False, False, tmpcol, tmpcol, "", Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.EraserStraightLine, Nothing)
                 Else
-                    msillyobline.SetValues(startpointx, startpointy, endpointx2, endpointy2, GraphicSize, False, False, tmpcol, tmpcol, "", Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.StraightLine, Nothing)
+                    shape.SetValues(startpointx, startpointy, endpointx2, endpointy2, GraphicSize, False, False, tmpcol, tmpcol, "", Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.StraightLine, Nothing)
                 End If
 
-                Dim mgraphic As GraphicsItem = msillyobline
 
-                If Not mgraphic Is Nothing Then
-                    MainDoc.GraphicsItems.Add(mgraphic)
-                    AddItemToUndo(mgraphic)
+                If Not shape Is Nothing Then
+                    MainDoc.GraphicsItems.Add(shape)
+                    AddItemToUndo(shape)
                     Me.Invalidate()
                     Exit Sub
                 End If
@@ -895,13 +884,12 @@ Handles MyBase.Load
                 End If
                 Dim tmpcol = GraphicLeftColor
                 Dim tmpcol2 As Color = GraphicRightColor
-                Dim sillyob As New ShapeImage
-                sillyob.SetValues(startpointx, startpointy, frmMain.BitmapBuffer.Width, frmMain.BitmapBuffer.Height, GraphicSizeShape, frmMain.SBorder.Checked, frmMain.GradHoz.Checked, tmpcol, tmpcol2, frmMain.ImageLocationBuffer, Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.GShapeImage, Nothing)
-                sillyob.BorderColor = frmMain.BorderColorBuffer
-                Dim mgraphic As GraphicsItem = sillyob
-                If Not mgraphic Is Nothing Then
-                    MainDoc.GraphicsItems.Add(mgraphic)
-                    AddItemToUndo(mgraphic)
+                Dim shape As New ShapeImage
+                shape.SetValues(startpointx, startpointy, frmMain.BitmapBuffer.Width, frmMain.BitmapBuffer.Height, GraphicSizeShape, frmMain.SBorder.Checked, frmMain.GradHoz.Checked, tmpcol, tmpcol2, frmMain.ImageLocationBuffer, Nothing, LineCap.Round, LineCap.Round, GraphicsItem.GraphicTypes.GShapeImage, Nothing)
+                shape.BorderColor = frmMain.BorderColorBuffer
+                If Not shape Is Nothing Then
+                    MainDoc.GraphicsItems.Add(shape)
+                    AddItemToUndo(shape)
                     Me.Invalidate()
                 End If
             End If
