@@ -42,8 +42,6 @@ Imports System.Drawing.Drawing2D
         ' A type that is already set is kept, and only NotSpecified becomes BrushLine.
         If ObjectType = GraphicTypes.NotSpecified Then
             ObjectType = GraphicTypes.BrushLine
-        Else
-            ObjectType = ObjectType
         End If
     End Sub
 

@@ -18,16 +18,15 @@ Public Class BlueRender
     Public Overrides ReadOnly Property ToolStripGradientMiddle() As System.Drawing.Color
         Get
             ' FromArgb takes alpha, red, green and blue. Alpha 255 is fully opaque, so this is red
-            ' 174, green 204, blue 255. The inner CType to Byte stops a constant above 255 from
-            ' compiling.
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(174, Byte), Integer), CType(CType(204, Byte), Integer), CType(CType(255, Byte), Integer))
+            ' 174, green 204, blue 255.
+            Return System.Drawing.Color.FromArgb(255, 174, 204, 255)
         End Get
     End Property
     Public Overrides ReadOnly Property ToolStripGradientEnd() As System.Drawing.Color
         Get
             ' The tool strip fades from White through the lighter middle to this darker end. The
             ' end is 40 lower in red and green and 22 lower in blue than the middle.
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(134, Byte), Integer), CType(CType(164, Byte), Integer), CType(CType(233, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 134, 164, 233)
         End Get
     End Property
 
@@ -36,7 +35,7 @@ Public Class BlueRender
             ' The menu strip runs the other way, from a dark shade to White. Here that shade is 10
             ' below ToolStripGradientEnd in each channel. In the green and silver tables the two
             ' are equal.
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(124, Byte), Integer), CType(CType(154, Byte), Integer), CType(CType(223, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 124, 154, 223)
         End Get
     End Property
     Public Overrides ReadOnly Property MenuStripGradientEnd() As System.Drawing.Color
@@ -60,12 +59,12 @@ Public Class BlueRender
         Get
             ' A pressed menu item fades from the dark shade through a lighter middle to White, the
             ' same direction as the menu strip.
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(124, Byte), Integer), CType(CType(154, Byte), Integer), CType(CType(223, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 124, 154, 223)
         End Get
     End Property
     Public Overrides ReadOnly Property MenuItemPressedGradientMiddle() As System.Drawing.Color
         Get
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(164, Byte), Integer), CType(CType(194, Byte), Integer), CType(CType(255, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 164, 194, 255)
         End Get
     End Property
     Public Overrides ReadOnly Property MenuItemPressedGradientEnd() As System.Drawing.Color
@@ -90,14 +89,14 @@ Public Class BlueRender
     End Property
     Public Overrides ReadOnly Property ToolStripContentPanelGradientEnd() As System.Drawing.Color
         Get
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(124, Byte), Integer), CType(CType(154, Byte), Integer), CType(CType(223, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 124, 154, 223)
         End Get
     End Property
     Public Overrides ReadOnly Property ToolStripPanelGradientBegin() As System.Drawing.Color
         Get
             ' This is the same value as MenuStripGradientBegin. The end of this gradient is not
             ' overridden and comes from the base table.
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(124, Byte), Integer), CType(CType(154, Byte), Integer), CType(CType(223, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 124, 154, 223)
         End Get
     End Property
 End Class
@@ -118,20 +117,20 @@ Public Class GreenRender
 
     Public Overrides ReadOnly Property ToolStripGradientMiddle() As System.Drawing.Color
         Get
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(157, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 192, 225, 157)
         End Get
     End Property
 
     Public Overrides ReadOnly Property ToolStripGradientEnd() As System.Drawing.Color
         Get
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(152, Byte), Integer), CType(CType(175, Byte), Integer), CType(CType(117, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 152, 175, 117)
         End Get
     End Property
 
     Public Overrides ReadOnly Property MenuStripGradientBegin() As System.Drawing.Color
         Get
             ' This equals ToolStripGradientEnd. Changing only one of the two breaks that match.
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(152, Byte), Integer), CType(CType(175, Byte), Integer), CType(CType(117, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 152, 175, 117)
         End Get
     End Property
 
@@ -155,13 +154,13 @@ Public Class GreenRender
 
     Public Overrides ReadOnly Property MenuItemPressedGradientBegin() As System.Drawing.Color
         Get
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(152, Byte), Integer), CType(CType(175, Byte), Integer), CType(CType(117, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 152, 175, 117)
         End Get
     End Property
 
     Public Overrides ReadOnly Property MenuItemPressedGradientMiddle() As System.Drawing.Color
         Get
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(225, Byte), Integer), CType(CType(157, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 192, 225, 157)
         End Get
     End Property
 
@@ -188,13 +187,13 @@ Public Class GreenRender
 
     Public Overrides ReadOnly Property ToolStripContentPanelGradientEnd() As System.Drawing.Color
         Get
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(152, Byte), Integer), CType(CType(175, Byte), Integer), CType(CType(117, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 152, 175, 117)
         End Get
     End Property
 
     Public Overrides ReadOnly Property ToolStripPanelGradientBegin() As System.Drawing.Color
         Get
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(152, Byte), Integer), CType(CType(175, Byte), Integer), CType(CType(117, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 152, 175, 117)
         End Get
     End Property
 
@@ -217,7 +216,7 @@ Public Class SilverRender
         Get
             ' This middle is 40 above the end in red and 44 above in green and blue.
             ' MenuItemPressedGradientMiddle reuses it.
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(202, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(227, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 202, 205, 227)
         End Get
     End Property
 
@@ -226,13 +225,13 @@ Public Class SilverRender
             ' The shade 162, 161, 183 is reused by MenuStripGradientBegin,
             ' MenuItemPressedGradientBegin, ToolStripContentPanelGradientEnd and
             ' ToolStripPanelGradientBegin. Edit all five together.
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(162, Byte), Integer), CType(CType(161, Byte), Integer), CType(CType(183, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 162, 161, 183)
         End Get
     End Property
 
     Public Overrides ReadOnly Property MenuStripGradientBegin() As System.Drawing.Color
         Get
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(162, Byte), Integer), CType(CType(161, Byte), Integer), CType(CType(183, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 162, 161, 183)
         End Get
     End Property
 
@@ -256,13 +255,13 @@ Public Class SilverRender
 
     Public Overrides ReadOnly Property MenuItemPressedGradientBegin() As System.Drawing.Color
         Get
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(162, Byte), Integer), CType(CType(161, Byte), Integer), CType(CType(183, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 162, 161, 183)
         End Get
     End Property
 
     Public Overrides ReadOnly Property MenuItemPressedGradientMiddle() As System.Drawing.Color
         Get
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(202, Byte), Integer), CType(CType(205, Byte), Integer), CType(CType(227, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 202, 205, 227)
         End Get
     End Property
 
@@ -291,14 +290,14 @@ Public Class SilverRender
 
     Public Overrides ReadOnly Property ToolStripContentPanelGradientEnd() As System.Drawing.Color
         Get
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(162, Byte), Integer), CType(CType(161, Byte), Integer), CType(CType(183, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 162, 161, 183)
         End Get
     End Property
 
 
     Public Overrides ReadOnly Property ToolStripPanelGradientBegin() As System.Drawing.Color
         Get
-            Return System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(162, Byte), Integer), CType(CType(161, Byte), Integer), CType(CType(183, Byte), Integer))
+            Return System.Drawing.Color.FromArgb(255, 162, 161, 183)
         End Get
     End Property
 

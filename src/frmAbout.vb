@@ -84,8 +84,7 @@ Public Class frmAbout
 
    Private Sub TTSLink_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TTSLink.Click
       Try
-         Dim p As System.Diagnostics.Process
-         p = System.Diagnostics.Process.Start("http://www.cyvolio.com/")
+         System.Diagnostics.Process.Start("http://www.cyvolio.com/")
       Catch ex As Exception
          MsgBox("There was an Error Accessing the vellania Software Website!", MsgBoxStyle.Exclamation, "3Board 2006")
       End Try

@@ -38,8 +38,6 @@ Public Class frmTextPreview
             ' and Height can size the form.
             labsizer.Refresh()
 
-            Dim intOffset As Integer = CInt(frmMain.numOffset.Value)
-
             'Set the form size to a little larger than the size of our text and offset (offset can be negative)
             Dim sizeNeeded As SizeF = myGraphics.MeasureString(buffertext, bufferfont)
             Dim locationNeeded As New PointF(10, 10)
