@@ -35,8 +35,8 @@ Partial Public Class frmMain
             SuspendRenderNotificationBox = True
             Dim expdialog As New ExportSet
             ' The custom size boxes start with the active document window's outer size.
-            CType(expdialog.CustomWidth, TextBox).Text = activedoc.Width
-            CType(expdialog.CustomHeight, TextBox).Text = activedoc.Height
+            expdialog.CustomWidth.Text = activedoc.Width
+            expdialog.CustomHeight.Text = activedoc.Height
             expdialog.ShowDialog()
             If expdialog.CancelClicked = True Then
                 SuspendRenderNotificationBox = False
@@ -176,8 +176,8 @@ Partial Public Class frmMain
                 ' gives 660 by 500. Empty or non-numeric text makes CDbl throw, and then the
                 ' measured extent is discarded for the document window size.
                 Try
-                    biggestx = biggestx + CDbl(CType(expdialog.OffsetValue, TextBox).Text)
-                    biggesty = biggesty + CDbl(CType(expdialog.OffsetValue, TextBox).Text)
+                    biggestx = biggestx + CDbl(expdialog.OffsetValue.Text)
+                    biggesty = biggesty + CDbl(expdialog.OffsetValue.Text)
                 Catch ex As Exception
                     biggestx = activedoc.Width
                     biggesty = activedoc.Height
@@ -202,7 +202,7 @@ Partial Public Class frmMain
                     ' The strings are converted to Integer implicitly, so non-numeric text falls
                     ' back to the window size. Zero or negative numbers pass here but make the
                     ' Bitmap constructor throw later, which the outer Catch reports.
-                    bmpset = New Rectangle(0, 0, CType(expdialog.CustomWidth, TextBox).Text, CType(expdialog.CustomHeight, TextBox).Text)
+                    bmpset = New Rectangle(0, 0, expdialog.CustomWidth.Text, expdialog.CustomHeight.Text)
                 Catch ex As Exception
                     bmpset = New Rectangle(0, 0, activedoc.Width, activedoc.Height)
                 End Try
@@ -367,9 +367,9 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub TheMagicButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TheMagicButton.Click
-        Dim splash As New frmAbout
-        splash.Enter_Egg1()
-        splash.ShowDialog()
+        Dim aboutBox As New frmAbout
+        aboutBox.Enter_Egg1()
+        aboutBox.ShowDialog()
     End Sub
 
     Private Sub ColorMain1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ColorMain1.DoubleClick
@@ -414,8 +414,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub btnSwap_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSwap.Click
         Try
-            Dim buf As Color = New Color
-            buf = ColorMain1.BackColor
+            Dim buf As Color = ColorMain1.BackColor
             ColorMain1.BackColor = ColorMain2.BackColor
             ColorMain1.Refresh()
             ColorMain2.BackColor = buf

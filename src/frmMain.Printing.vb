@@ -291,7 +291,7 @@ Partial Public Class frmMain
                     ' The height follows the buffer's aspect ratio from the page width. Example:
                     ' an 800 x 600 buffer on 850 x 1100 paper turned landscape gives width 1100
                     ' and height 825.
-                    ratio = CDbl(printerbuffer.Height) / CDbl(printerbuffer.Width)
+                    ratio = printerbuffer.Height / printerbuffer.Width
                     pageheight = Math.Round(pagewidth * ratio)
                     Dim destrec As Rectangle
                     ' The border insets 20 on each side, so 40 comes off each dimension. With the
@@ -318,7 +318,7 @@ Partial Public Class frmMain
                     Dim pageheight As Integer
                     pageheight = 0
                     Dim ratio As Double
-                    ratio = CDbl(printerbuffer.Height) / CDbl(printerbuffer.Width)
+                    ratio = printerbuffer.Height / printerbuffer.Width
                     ' Portrait example: 800 x 600 on 850-wide paper gives 850 * 0.75 = 637.5,
                     ' which rounds to even as 638.
                     pageheight = Math.Round(pagewidth * ratio)
@@ -365,19 +365,19 @@ Partial Public Class frmMain
                 SuspendRenderNotificationBox = True
                 PrintSet.ShowDialog()
                 PrintDoc.DefaultPageSettings.Landscape = printland
-                Dim PrintDialog1 As System.Windows.Forms.PrintPreviewDialog
-                PrintDialog1 = New PrintPreviewDialog
-                PrintDialog1.Document = PrintDoc
-                PrintDialog1.WindowState = FormWindowState.Maximized
-                PrintDialog1.Icon = My.Resources.PrintPreviewIcon
-                PrintDialog1.Text = "3Board 2006 - Print Preview"
+                Dim PreviewDialog As System.Windows.Forms.PrintPreviewDialog
+                PreviewDialog = New PrintPreviewDialog
+                PreviewDialog.Document = PrintDoc
+                PreviewDialog.WindowState = FormWindowState.Maximized
+                PreviewDialog.Icon = My.Resources.PrintPreviewIcon
+                PreviewDialog.Text = "3Board 2006 - Print Preview"
                 ' The preview renders through the same PrintPage handler, so it uses the options
                 ' just set in PrintSet.
                 ' Mono's preview keeps the controller an earlier preview left on PrintDoc, which
                 ' sends the pages to that preview, so a plain one is set again here.
                 PrintDoc.PrintController = New System.Drawing.Printing.StandardPrintController
-                PrintDialog1.ShowDialog()
-                PrintDialog1.Dispose()
+                PreviewDialog.ShowDialog()
+                PreviewDialog.Dispose()
                 SuspendRenderNotificationBox = False
             End If
             Me.Refresh()
@@ -448,11 +448,11 @@ Partial Public Class frmMain
             fd.ShowColor = False
             fd.AllowScriptChange = False
             SuspendRenderNotificationBox = True
-            Dim btm As System.Windows.Forms.DialogResult = fd.ShowDialog()
+            Dim results As System.Windows.Forms.DialogResult = fd.ShowDialog()
             ' clickno is reset as soon as the font dialog closes, whatever the result.
             clickno = "0"
 
-            If btm = Windows.Forms.DialogResult.OK Then
+            If results = Windows.Forms.DialogResult.OK Then
                 Me.Refresh()
                 FontBuffer = fd.Font
                 ' The Bold-only and Italic-only cases return early, so the clickno reset and
@@ -552,8 +552,8 @@ Partial Public Class frmMain
             opd.CheckPathExists = True
             opd.Title = "Open Image..."
             SuspendRenderNotificationBox = True
-            Dim mssgb As System.Windows.Forms.DialogResult = opd.ShowDialog()
-            If mssgb = Windows.Forms.DialogResult.OK Then
+            Dim results As System.Windows.Forms.DialogResult = opd.ShowDialog()
+            If results = Windows.Forms.DialogResult.OK Then
                 Dim bm As Bitmap = New Bitmap(opd.FileName)
                 ' BitmapBuffer and the preview each get their own clone of the loaded bitmap.
                 BitmapBuffer = bm.Clone

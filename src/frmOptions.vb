@@ -119,20 +119,19 @@ Public Class frmOptions
         End If
         Me.Refresh()
         Try
-            Dim xtype As String = "blue"
-            xtype = My.Settings.GUI_Theme
+            Dim theme As String = My.Settings.GUI_Theme
             labPVer.Text = "Product Version: " & Globalvar.ApplicationCoreVersion
             tmpRenBox = My.Settings.RenderBoxShow
-            If xtype = "blue" Then
+            If theme = "blue" Then
                 optblue.Checked = True
             End If
-            If xtype = "silver" Then
+            If theme = "silver" Then
                 optsilver.Checked = True
             End If
-            If xtype = "green" Then
+            If theme = "green" Then
                 optgreen.Checked = True
             End If
-            optchange = xtype
+            optchange = theme
             If Globalvar.CurrentStartupCommand = "nosettingsave" Then
                 imgRO_Settings.Visible = True
             End If
@@ -184,7 +183,7 @@ Public Class frmOptions
     Private Sub btnok_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Try
             My.Settings.StandardCursorSet = selCursorDef.Checked
-            Dim xtype As String = "blue"
+            Dim theme As String = "blue"
             If optblue.Checked = True And optchange = "blue" Then
                 Me.Close()
                 Exit Sub
@@ -198,15 +197,15 @@ Public Class frmOptions
                 Exit Sub
             End If
             If optblue.Checked Then
-                xtype = "blue"
+                theme = "blue"
             End If
             If optsilver.Checked Then
-                xtype = "silver"
+                theme = "silver"
             End If
             If optgreen.Checked Then
-                xtype = "green"
+                theme = "green"
             End If
-            My.Settings.GUI_Theme = xtype
+            My.Settings.GUI_Theme = theme
             Call iBoard.GetGUIVars.WorkOutGUIVars()
 
             Me.Close()
@@ -224,7 +223,7 @@ Public Class frmOptions
             Prog_Desc.Refresh() : Prog_Server.Refresh()
             System.Threading.Thread.Sleep(250)
 
-            Dim NewVersionForClassicMaker As String
+            Dim NewVersion As String
             Dim NewVersionDetails As String
             Dim NewVersionLink As String
 
@@ -239,7 +238,7 @@ Public Class frmOptions
 
             System.Threading.Thread.Sleep(250)
 
-            NewVersionForClassicMaker = Globalvar.ApplicationCoreVersion
+            NewVersion = Globalvar.ApplicationCoreVersion
             NewVersionLink = "http://www.vendor.example/"
 
             Prog_Desc.Text = "Connecting To Server..."
@@ -251,14 +250,14 @@ Public Class frmOptions
             dl_client.DownloadFile("http://updates.vendor.example/products/3Board/updatver.upver", Application.StartupPath & "\updattemp4.up")
             FileOpen(5, Application.StartupPath & "\updattemp4.up", OpenMode.Input)
 
-            Input(5, NewVersionForClassicMaker)
+            Input(5, NewVersion)
 
             FileClose(5)
             Prog_Desc.Text = "Initial Version Check..."
             Prog_Server.Value = 50
             Prog_Desc.Refresh() : Prog_Server.Refresh()
             System.Threading.Thread.Sleep(250)
-            If NewVersionForClassicMaker = Globalvar.ApplicationCoreVersion Then
+            If NewVersion = Globalvar.ApplicationCoreVersion Then
                 Prog_Server.Value = 0
                 Prog_Desc.Text = ""
                 Prog_Desc.Refresh() : Prog_Server.Refresh()
@@ -311,7 +310,7 @@ Public Class frmOptions
                 Prog_Desc.Refresh() : Prog_Server.Refresh()
 
                 frmUpdate.link = NewVersionLink
-                frmUpdate.newver = NewVersionForClassicMaker
+                frmUpdate.newver = NewVersion
                 frmUpdate.msg = NewVersionDetails
                 frmUpdate.ShowDialog()
             Else
@@ -391,15 +390,15 @@ Public Class frmOptions
 
     Private Sub btnAss_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAss.Click
         Try
-            Dim x As New FileAssociation
-            x.Extension = "bpd"
-            x.ContentType = "document/3BoardFile"
-            x.FullName = "3Board Document File"
-            x.ProperName = "BPD File"
-            x.AddCommand("open", """" & Application.StartupPath & "\iBoard.exe"" ""%1""")
-            x.IconPath = Application.StartupPath & "\3Board_res.dll"
-            x.IconIndex = 1
-            x.Create()
+            Dim association As New FileAssociation
+            association.Extension = "bpd"
+            association.ContentType = "document/3BoardFile"
+            association.FullName = "3Board Document File"
+            association.ProperName = "BPD File"
+            association.AddCommand("open", """" & Application.StartupPath & "\iBoard.exe"" ""%1""")
+            association.IconPath = Application.StartupPath & "\3Board_res.dll"
+            association.IconIndex = 1
+            association.Create()
             System.Threading.Thread.Sleep(1000)
             MsgBox("Associating The 3Board Document File Was Successful", MsgBoxStyle.Information, "3Board 2006")
         Catch se As System.Security.SecurityException
@@ -491,7 +490,7 @@ Public Class frmOptions
     Private Sub optgreen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optgreen.CheckedChanged
         If optgreen.Checked = True Then
             imgTheme.Image = My.Resources.GreenTheme
-            pnlTheme.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(197, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(194, Byte), Integer))
+            pnlTheme.BackColor = System.Drawing.Color.FromArgb(255, 197, 224, 194)
             Me.Refresh()
         End If
     End Sub
