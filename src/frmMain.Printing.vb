@@ -130,12 +130,12 @@ Partial Public Class frmMain
             Dim printerbuffer As Bitmap = New Bitmap(ChildForm.Width, ChildForm.Height)
             Dim g As Graphics
 
-            If printfull = True Then ' to check if the user wants to print to the size of the DocX object only...
+            If printfull = True Then ' to check if the user wants to print to the size of the Doc object only...
                 Dim sizex, sizey As Integer
                 sizex = 0
                 sizey = 0
                 Dim Doc As DocumentFunctions
-                Doc = ChildForm.GetDocument() ' Create the DocX object for interacting with each object drawn on the ChildForm...
+                Doc = ChildForm.GetDocument() ' Create the Doc object for interacting with each object drawn on the ChildForm...
 
                 ' Fit-to-content bounds: sizex and sizey start at 0 and only grow. The buffer
                 ' therefore spans from the origin to the furthest right and bottom edge of any
