@@ -9,13 +9,6 @@ Imports System.math
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-#Region "Variables"
-
-#End Region
-
-#Region "Controls"
-#End Region
-
 #Region "MDI Series"
 
 #Region "Menu Item Buttons"
@@ -733,10 +726,5 @@ Partial Public Class frmMain
         End If
         btnBorderColor.Refresh()
     End Sub
-
-#Region "Toolbox Buttons"
-
-
-#End Region
 
 End Class
