@@ -85,13 +85,13 @@ Partial Public Class frmMain
             frmDocMain = ActiveMdiChild
 
             If Not frmDocMain Is Nothing Then
-                Dim NewDoc As frmDoc
+                Dim NewView As frmDoc
                 ' The second window views the same DocumentFunctions object as the active one.
                 ' Registering it in ViewList ties it to that document.
-                NewDoc = New frmDoc(frmDocMain.GetDocument(), Me)
+                NewView = New frmDoc(frmDocMain.GetDocument(), Me)
 
-                NewDoc.GetDocument().ViewList.Add(NewDoc)
-                NewDoc.Show()
+                NewView.GetDocument().ViewList.Add(NewView)
+                NewView.Show()
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation)
