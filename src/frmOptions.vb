@@ -395,7 +395,7 @@ Public Class frmOptions
             association.ContentType = "document/3BoardFile"
             association.FullName = "3Board Document File"
             association.ProperName = "BPD File"
-            association.AddCommand("open", """" & Application.StartupPath & "\iBoard.exe"" ""%1""")
+            association.AddCommand("open", """" & Application.StartupPath & "\iBoard.exe"" %1")
             association.IconPath = Application.StartupPath & "\3Board_res.dll"
             association.IconIndex = 1
             association.Create()

@@ -170,7 +170,7 @@ Public Class OptionsTests
                 Assert.Equal("BPD File|document/3BoardFile", ext.GetValue("") & "|" & ext.GetValue("Content Type"))
                 Assert.Equal("3Board Document File", type.GetValue(""))
                 Assert.Equal(dir & "\3Board_res.dll,1", type.OpenSubKey("DefaultIcon").GetValue(""))
-                Assert.Equal("""" & dir & "\iBoard.exe"" ""%1""", type.OpenSubKey("shell\open\command").GetValue(""))
+                Assert.Equal("""" & dir & "\iBoard.exe"" %1", type.OpenSubKey("shell\open\command").GetValue(""))
             End Using
         Finally
             root.DeleteSubKeyTree(".bpd", False)
